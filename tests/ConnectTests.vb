@@ -50,12 +50,7 @@ Public Class ConnectTests
       ShowWin(win)
       win.cmbPortName.Items.Add("/dev/ttySKT330none")
       win.cmbPortName.SelectedIndex = win.cmbPortName.Items.Count - 1
-      Dim message As String = Nothing
-      OnDialog(Sub(box)
-                 message = MessageText(box)
-                 Press(box, DialogResult.OK)
-               End Sub)
-      win.Button1.PerformClick()
+      Dim message As String = Answer(AddressOf win.Button1.PerformClick, DialogResult.OK)
 
       Assert.False(String.IsNullOrEmpty(message))
       Assert.False(win.SerialPort1.IsOpen)

@@ -72,6 +72,19 @@ Module Desktop
     t.Start()
   End Sub
 
+  ''' <summary>
+  ''' click で開くメッセージボックスに result で答え、そのメッセージを返します。
+  ''' </summary>
+  Function Answer(click As Action, result As DialogResult) As String
+    Dim message As String = Nothing
+    OnDialog(Sub(box)
+               message = MessageText(box)
+               Press(box, result)
+             End Sub)
+    click()
+    Return message
+  End Function
+
   Function MessageText(box As Form) As String
     Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
   End Function

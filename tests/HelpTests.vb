@@ -8,12 +8,8 @@ Public Class HelpTests
       OnDialog(Sub(dialog)
                  Dim lic As License = CType(dialog, License)
                  For Each key As String In {"", "ABCD-1234"}
-                   OnDialog(Sub(box)
-                              messages.Add(MessageText(box))
-                              Press(box, DialogResult.OK)
-                            End Sub)
                    lic.TextBox1.Text = key
-                   lic.Button1.PerformClick()
+                   messages.Add(Answer(AddressOf lic.Button1.PerformClick, DialogResult.OK))
                  Next
                  stillOpen = lic.Visible
                  lic.Button2.PerformClick()

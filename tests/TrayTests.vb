@@ -1,24 +1,11 @@
 Public Class TrayTests
   Const Question As String = "アプリケーションを終了しますか？"
 
-  ''' <summary>
-  ''' click で終了を選び、確認に answer で答えて、確認のメッセージを返します。
-  ''' </summary>
-  Function AskExit(click As Action, answer As DialogResult) As String
-    Dim message As String = Nothing
-    OnDialog(Sub(box)
-               message = MessageText(box)
-               Press(box, answer)
-             End Sub)
-    click()
-    Return message
-  End Function
-
   <Fact>
   Public Sub TrayExitNoKeepsRunningAndSettingsShowsWindow()
     Using win As SKT330Win = StartWin()
       Assert.False(win.Visible)
-      Assert.Equal(Question, AskExit(AddressOf win.終了ToolStripMenuItem1.PerformClick, DialogResult.No))
+      Assert.Equal(Question, Answer(AddressOf win.終了ToolStripMenuItem1.PerformClick, DialogResult.No))
       Assert.True(win.SerialPort1.IsOpen)
       Assert.False(win.IsDisposed)
 
@@ -31,11 +18,11 @@ Public Class TrayTests
   Public Sub ExitButtonAndMenuAsk()
     Using win As SKT330Win = StartWin()
       ShowWin(win)
-      Assert.Equal(Question, AskExit(AddressOf win.Button2.PerformClick, DialogResult.No))
-      Assert.Equal(Question, AskExit(AddressOf win.終了ToolStripMenuItem.PerformClick, DialogResult.No))
+      Assert.Equal(Question, Answer(AddressOf win.Button2.PerformClick, DialogResult.No))
+      Assert.Equal(Question, Answer(AddressOf win.終了ToolStripMenuItem.PerformClick, DialogResult.No))
       Assert.True(win.Visible)
 
-      Assert.Equal(Question, AskExit(AddressOf win.Button2.PerformClick, DialogResult.Yes))
+      Assert.Equal(Question, Answer(AddressOf win.Button2.PerformClick, DialogResult.Yes))
       Assert.True(WaitFor(Function() win.IsDisposed))
     End Using
   End Sub
