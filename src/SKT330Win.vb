@@ -13,6 +13,7 @@ Public Class SKT330Win
   Dim suffixC As Integer
   Dim barData As String
   Dim scanData As String
+  Dim restData As String
   ''' <summary>
   ''' CreateSubKey opens the settings key, creating it on first run, so every later GetValue and
   ''' SetValue can rely on it existing.
@@ -27,6 +28,7 @@ Public Class SKT330Win
     If objMutex.WaitOne(0, False) = False Then
       MessageBox.Show("すでにアプリケーションが起動しています")
       Me.Close()
+      Exit Sub
     End If
 
     Dim maker As String = CType(regkey.GetValue("maker"), String)
@@ -117,7 +119,9 @@ Public Class SKT330Win
       regkey.SetValue("handshake", Me.handValue)
       Me.suffixC = 0
       regkey.SetValue("suffix", Me.suffixC)
-      Me.cmbPortName.SelectedIndex = 0
+      If Me.cmbPortName.Items.Count > 0 Then
+        Me.cmbPortName.SelectedIndex = 0
+      End If
     Else
       Me.bRate = CInt(regkey.GetValue("boudrate"))
       Me.dBit = CInt(regkey.GetValue("data"))
@@ -188,7 +192,9 @@ Public Class SKT330Win
     ' The saved port is no longer present. The first port is selected but not opened.
     If Me.cmbPortName.SelectedIndex = -1 Then
       MsgBox("COMが開けません！")
-      Me.cmbPortName.SelectedIndex = 0
+      If Me.cmbPortName.Items.Count > 0 Then
+        Me.cmbPortName.SelectedIndex = 0
+      End If
     Else
       connectRouchin()
     End If
@@ -287,7 +293,7 @@ Public Class SKT330Win
               Exit For
             End If
           Next
-        Else
+        ElseIf Me.cmbPortName.Items.Count > 0 Then
           Me.cmbPortName.SelectedIndex = 0
         End If
       End If
@@ -307,10 +313,13 @@ Public Class SKT330Win
     End If
   End Sub
   Private Sub SerialPort1_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
-    ' Stopping the timer first keeps an incoming chunk from racing the partial-frame discard.
-    Me.Timer1.Enabled = False
     Dim sData As String = Me.SerialPort1.ReadExisting()
-    receiveProtocl(sData)
+    ' 受信イベントは別のスレッドで起きるので、タイマーと受信データはフォームのスレッドで扱う
+    Me.BeginInvoke(Sub()
+                     ' Stopping the timer first keeps an incoming chunk from racing the partial-frame discard.
+                     Me.Timer1.Enabled = False
+                     receiveProtocl(sData)
+                   End Sub)
   End Sub
   ''' <summary>
   ''' Toggles the port. If open, it closes. Otherwise it applies the form settings, saves them when
@@ -321,6 +330,8 @@ Public Class SKT330Win
     If Me.SerialPort1.IsOpen Then
       Me.SerialPort1.Close()
       Me.Button1.Text = "接続"
+    ElseIf Me.cmbPortName.SelectedIndex = -1 Then
+      MsgBox("COMが開けません！")
     Else
       'ポート名
       Me.SerialPort1.PortName = Me.cmbPortName.SelectedItem.ToString
@@ -428,6 +439,7 @@ Public Class SKT330Win
     Dim bdata As String
     ' Chunks accumulate across DataReceived calls until a framing function finds a complete frame.
     Me.scanData = Me.scanData & receiveData
+    Me.restData = ""
     Select Case Me.handValue
       Case 1
         bdata = termCR(Me.scanData)
@@ -504,19 +516,24 @@ Public Class SKT330Win
         My.Computer.Keyboard.SendKeys("{ENTER}", True)
       End If
       Me.scanData = ""
+      ' フレームの後に届いたデータは、次のフレームとして処理する
+      If Me.restData <> "" Then
+        receiveProtocl(Me.restData)
+      End If
     End If
     Return True
   End Function
 
   ''' <summary>
-  ''' Any CR in the buffer counts as the end of a frame, and exactly one trailing character is
-  ''' dropped. "123" followed by CR gives "123". Without a CR it returns "" and arms the timeout.
+  ''' The first CR in the buffer ends the frame. "123" followed by CR gives "123", and what follows the CR
+  ''' is kept in restData. Without a CR it returns "" and arms the timeout.
   ''' </summary>
   Private Function termCR(x As String) As String
     Dim trm As Integer = -1
     trm = x.IndexOf(Chr(13), 0)
     If trm >= 0 Then
-      x = x.Substring(0, x.Length - 1)
+      Me.restData = x.Substring(trm + 1)
+      x = x.Substring(0, trm)
     Else
       x = ""
       Timer1.Interval = 500
@@ -526,16 +543,17 @@ Public Class SKT330Win
   End Function
 
   ''' <summary>
-  ''' Both CR and LF must appear somewhere, and then the last two characters are dropped. "123"
-  ''' followed by CR LF gives "123".
+  ''' The first CR ends the frame when the first LF comes right after it. "123" followed by CR LF gives
+  ''' "123", and what follows the LF is kept in restData.
   ''' </summary>
   Private Function termCRLF(x As String) As String
     Dim trmCR As Integer = -1
     Dim trmLF As Integer = -1
     trmCR = x.IndexOf(Chr(13), 0)
     trmLF = x.IndexOf(Chr(10), 0)
-    If trmCR >= 0 And trmLF >= 0 Then
-      x = x.Substring(0, x.Length - 2)
+    If trmCR >= 0 And trmLF = trmCR + 1 Then
+      Me.restData = x.Substring(trmLF + 1)
+      x = x.Substring(0, trmCR)
     Else
       x = ""
       Timer1.Interval = 500
@@ -546,7 +564,8 @@ Public Class SKT330Win
 
   ''' <summary>
   ''' Returns the text between the first STX and the first ETX after it. STX "AB" ETX gives stx 0,
-  ''' etx 3 and Substring(1, 2) = "AB". Anything outside the frame is dropped.
+  ''' etx 3 and Substring(1, 2) = "AB". Bytes before the STX are dropped, and what follows the ETX is
+  ''' kept in restData.
   ''' </summary>
   Private Function stxetx(x As String) As String
     Dim stx As Integer = -1
@@ -555,6 +574,7 @@ Public Class SKT330Win
     If stx >= 0 Then
       etx = x.IndexOf(Chr(3), stx)
       If stx >= 0 And etx >= 2 Then
+        Me.restData = x.Substring(etx + 1)
         x = x.Substring(stx + 1, etx - (stx + 1))
       Else
         x = ""

@@ -55,6 +55,16 @@ Public Class ConnectTests
       Assert.False(String.IsNullOrEmpty(message))
       Assert.False(win.SerialPort1.IsOpen)
       Assert.Equal("接続", win.Button1.Text)
+
+      ' 一覧にないポート名を入力して、ポートが選ばれていないとき
+      win.Activate()
+      win.cmbPortName.Focus()
+      WaitFor(Function() Form.ActiveForm Is win AndAlso win.cmbPortName.Focused)
+      SendKeys.SendWait("COM9")
+      Pump(100)
+      Assert.Equal("COM9", win.cmbPortName.Text)
+      Assert.Equal("COMが開けません！", Answer(AddressOf win.Button1.PerformClick, DialogResult.OK))
+      Assert.False(win.SerialPort1.IsOpen)
     End Using
   End Sub
 End Class

@@ -113,15 +113,19 @@ Module Desktop
   End Function
 
   ''' <summary>
-  ''' スキャナーから data を送り、Windows と同じように SerialPort1 の DataReceived を起こします
-  ''' （Mono は起こしません）。
+  ''' スキャナーから data を送り、Windows と同じように別のスレッドで SerialPort1 の DataReceived を
+  ''' 起こします（Mono は起こしません）。
   ''' </summary>
   Sub Scan(win As SKT330Win, scanner As SerialPort, data As String)
     scanner.Write(data)
     WaitFor(Function() win.SerialPort1.BytesToRead >= data.Length)
     Dim args As Object = GetType(SerialDataReceivedEventArgs).GetConstructor(
       BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialData)}, Nothing).Invoke({SerialData.Chars})
-    GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing).Invoke(win.SerialPort1, {args})
+    Dim raise As New Threading.Thread(
+      Sub() GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing).Invoke(win.SerialPort1, {args}))
+    raise.Start()
+    WaitFor(Function() Not raise.IsAlive)
+    Pump(100)
   End Sub
 
   ''' <summary>

@@ -18,6 +18,13 @@ Public Class ScanTests
       Scan(win, scanner, "C" & ETX)
       Assert.Equal("ABC", box.Text)
       Assert.Equal(ACK, Answers(scanner, 200))
+
+      ' 1 回で届いた 2 つのフレームと、次のフレームの始め
+      box.Clear()
+      Scan(win, scanner, STX & "12" & ETX & STX & "34" & ETX & STX & "5")
+      Scan(win, scanner, "6" & ETX)
+      Assert.Equal("123456", box.Text)
+      Assert.Equal(ACK & ACK & ACK, Answers(scanner, 200))
       box.FindForm().Dispose()
     End Using
   End Sub
