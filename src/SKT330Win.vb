@@ -8,8 +8,8 @@ Public Class SKT330Win
   Dim dBit As Integer
   Dim pBit As Integer
   Dim sBit As Integer
-  Dim tProtocl As Integer
-  Dim handValue As Integer
+  Dim flowControl As Integer
+  Dim transferProtocol As Integer
   Dim suffixC As Integer
   Dim barData As String
   Dim scanData As String
@@ -112,11 +112,11 @@ Public Class SKT330Win
       regkey.SetValue("parity", Me.pBit)
       Me.sBit = 1
       regkey.SetValue("stop", Me.sBit)
-      Me.tProtocl = 0
-      regkey.SetValue("protocol", Me.tProtocl)
-      ' handValue is an index into transProtocol. 6 is "ACK/NAK STX-ETX".
-      Me.handValue = 6
-      regkey.SetValue("handshake", Me.handValue)
+      Me.flowControl = 0
+      regkey.SetValue("protocol", Me.flowControl)
+      ' transferProtocol is an index into transProtocol. 6 is "ACK/NAK STX-ETX".
+      Me.transferProtocol = 6
+      regkey.SetValue("handshake", Me.transferProtocol)
       Me.suffixC = 0
       regkey.SetValue("suffix", Me.suffixC)
       If Me.cmbPortName.Items.Count > 0 Then
@@ -127,8 +127,8 @@ Public Class SKT330Win
       Me.dBit = CInt(regkey.GetValue("data"))
       Me.pBit = CInt(regkey.GetValue("parity"))
       Me.sBit = CInt(regkey.GetValue("stop"))
-      Me.tProtocl = CInt(regkey.GetValue("protocol"))
-      Me.handValue = CInt(regkey.GetValue("handshake"))
+      Me.flowControl = CInt(regkey.GetValue("protocol"))
+      Me.transferProtocol = CInt(regkey.GetValue("handshake"))
       Me.suffixC = CInt(regkey.GetValue("suffix"))
 
       ' comlist is indexed by combo position. This works because the combo was filled from the
@@ -165,9 +165,9 @@ Public Class SKT330Win
       Me.RadioButton5.Checked = True
     End If
 
-    ' tProtocl holds the flow-control choice (0 to 3) under the registry name "protocol".
-    ' handValue holds the transfer protocol under "handshake".
-    Select Case Me.tProtocl
+    ' flowControl (0 to 3) is saved under the registry name "protocol", and transferProtocol
+    ' under "handshake".
+    Select Case Me.flowControl
       Case 0
         Me.RadioButton6.Checked = True
         Exit Select
@@ -181,7 +181,7 @@ Public Class SKT330Win
         Me.RadioButton9.Checked = True
         Exit Select
     End Select
-    Me.transProtocol.SelectedIndex = Me.handValue
+    Me.transProtocol.SelectedIndex = Me.transferProtocol
 
     If Me.suffixC = 1 Then
       Me.CheckBox1.Checked = True
@@ -301,14 +301,14 @@ Public Class SKT330Win
   End Sub
   ''' <summary>
   ''' This fires when a partial frame gets no more data within the interval (500 ms once a term
-  ''' function has run). The buffer is discarded, and in ACK/NAK modes (handValue 4 to 6) NAK 0x15
-  ''' is sent.
+  ''' function has run). The buffer is discarded, and in ACK/NAK modes (transferProtocol 4 to 6)
+  ''' NAK 0x15 is sent.
   ''' </summary>
   Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
     Me.Timer1.Enabled = False
     Me.scanData = ""
     'NAK送信
-    If Me.handValue > 3 Then
+    If Me.transferProtocol > 3 Then
       Me.SerialPort1.Write(Chr(21))
     End If
   End Sub
@@ -376,20 +376,20 @@ Public Class SKT330Win
       'フロー制御
       If Me.RadioButton6.Checked = True Then
         Me.SerialPort1.Handshake = Handshake.None
-        Me.tProtocl = 0
+        Me.flowControl = 0
       ElseIf Me.RadioButton7.Checked = True Then
         Me.SerialPort1.Handshake = Handshake.RequestToSend
-        Me.tProtocl = 1
+        Me.flowControl = 1
       ElseIf Me.RadioButton8.Checked = True Then
         Me.SerialPort1.Handshake = Handshake.XOnXOff
-        Me.tProtocl = 2
+        Me.flowControl = 2
       ElseIf Me.RadioButton9.Checked = True Then
         Me.SerialPort1.Handshake = Handshake.RequestToSendXOnXOff
-        Me.tProtocl = 3
+        Me.flowControl = 3
       End If
 
       '伝送手順
-      Me.handValue = Me.transProtocol.SelectedIndex
+      Me.transferProtocol = Me.transProtocol.SelectedIndex
 
       'Suffix Enter
       If Me.CheckBox1.Checked = True Then
@@ -409,8 +409,8 @@ Public Class SKT330Win
         regkey.SetValue("data", Me.dBit)
         regkey.SetValue("parity", Me.pBit)
         regkey.SetValue("stop", Me.sBit)
-        regkey.SetValue("protocol", Me.tProtocl)
-        regkey.SetValue("handshake", Me.handValue)
+        regkey.SetValue("protocol", Me.flowControl)
+        regkey.SetValue("handshake", Me.transferProtocol)
         regkey.SetValue("suffix", Me.suffixC)
       End If
       'オープン
@@ -440,7 +440,7 @@ Public Class SKT330Win
     ' Chunks accumulate across DataReceived calls until a framing function finds a complete frame.
     Me.scanData = Me.scanData & receiveData
     Me.restData = ""
-    Select Case Me.handValue
+    Select Case Me.transferProtocol
       Case 1
         bdata = termCR(Me.scanData)
         If bdata <> "" Then
@@ -480,7 +480,7 @@ Public Class SKT330Win
           Me.SerialPort1.Write(Chr(6))
         End If
         Exit Select
-      ' With handValue 0 there is no framing. Whatever is buffered is typed as soon as a non-empty
+      ' With transferProtocol 0 there is no framing. Whatever is buffered is typed as soon as a non-empty
       ' chunk arrives.
       Case Else
         bdata = receiveData
